@@ -4,20 +4,9 @@ Public Class Form1Tests
 
     <Fact>
     Public Sub TheProgramOpensForm1()
-        Dim Titles As New List(Of String)
-        Dim Ticker As New Timer With {.Interval = 200}
-        AddHandler Ticker.Tick, Sub()
-                                    For Each Open As Form In Application.OpenForms
-                                        Titles.Add(Open.GetType().Name & ": " & Open.Text)
-                                        Open.Close()
-                                        Exit For
-                                    Next
-                                End Sub
-        Ticker.Start()
-        GetType(SyteVel.Form1).Assembly.EntryPoint.Invoke(Nothing, {New String() {}})
-        Ticker.Dispose()
+        Dim Titles = Showing(Sub() GetType(SyteVel.Form1).Assembly.EntryPoint.Invoke(Nothing, {New String() {}}))
         Using Designed As New SyteVel.Form1
-            Assert.Equal({"Form1: " & Designed.Text}, Titles)
+            Assert.Equal({Designed.Text}, Titles)
         End Using
     End Sub
 

@@ -7,14 +7,15 @@ Public Module Ui
         Return Form
     End Function
 
-    ' Presses the button and returns what it showed: the text of each message box and the title of each other window.
+    ' Runs Action and returns what it showed: the text of each message box and the title of each other new window.
     ' A window that is not a message box goes to Answer, or is closed.
-    Public Function Press(ByVal Form As Form, ByVal Button As String, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
+    Public Function Showing(ByVal Action As Action, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
+        Dim Before As Form() = Application.OpenForms.Cast(Of Form).ToArray()
         Dim Shown As New List(Of String)
         Dim Ticker As New Timer With {.Interval = 100}
         AddHandler Ticker.Tick, Sub()
                                     For Each Other As Form In Application.OpenForms
-                                        If Other Is Form OrElse Not Other.Visible Then Continue For
+                                        If Before.Contains(Other) OrElse Not Other.Visible Then Continue For
                                         Dim Message As FieldInfo = Other.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
                                         Shown.Add(If(Message Is Nothing, Other.Text, CStr(Message.GetValue(Other))))
                                         If Message Is Nothing AndAlso Answer IsNot Nothing Then Answer(Other) Else Other.Close()
@@ -22,9 +23,13 @@ Public Module Ui
                                     Next
                                 End Sub
         Ticker.Start()
-        CType(Form.Controls(Button), Button).PerformClick()
+        Action()
         Ticker.Dispose()
         Return Shown
+    End Function
+
+    Public Function Press(ByVal Form As Form, ByVal Button As String, Optional ByVal Answer As Action(Of Form) = Nothing) As List(Of String)
+        Return Showing(AddressOf CType(Form.Controls(Button), Button).PerformClick, Answer)
     End Function
 
     Public Function Query(ByVal Form As Form, ByVal Sql As String) As List(Of String)
