@@ -22,17 +22,27 @@ Public Class Form1
         'PS: You can adapt it to suit your needs
 
         Dim strProvider As String = "PROVIDER=Microsoft.ACE.OLEDB.12.0;"
-        Dim strDataSource As String = "DATA SOURCE=" & txtDB.Text & ";"
+        Dim strDataSource As String = KeyValue("DATA SOURCE", txtDB.Text)
         ' When left as Nothing, this concatenates as empty, so no password key is sent.
         Dim strPassword As String = Nothing
 
         'icase you need to modify the connection string
         'based on the database version you are using
         If txtPass.TextLength > 0 Then
-            strPassword = "Jet OLEDB:Database Password=" & txtPass.Text & ";"
+            strPassword = KeyValue("Jet OLEDB:Database Password", txtPass.Text)
         End If
 
         Return strProvider & strDataSource & strPassword
+
+    End Function
+
+    Private Function KeyValue(ByVal strKey As String, ByVal strValue As String) As String
+        'This function writes one key of the connection string, and quotes a value
+        'that holds a semicolon, quote or equals sign so that it stays one value
+
+        Dim sbPair As New Text.StringBuilder
+        Common.DbConnectionStringBuilder.AppendKeyValuePair(sbPair, strKey, strValue)
+        Return sbPair.ToString() & ";"
 
     End Function
 
@@ -104,6 +114,7 @@ Public Class Form1
             Conn.Close()
 
         Catch ex As Exception
+            Conn.Close()
             MsgBox("Error: " & ex.Message)
         End Try
 

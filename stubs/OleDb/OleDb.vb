@@ -9,7 +9,7 @@ Namespace OleDb
 
         Public Sub Open()
             Dim Keys As New DbConnectionStringBuilder With {.ConnectionString = ConnectionString}
-            Sqlite = New SqliteConnection("Data Source=" & CStr(Keys("DATA SOURCE")) & ";FailIfMissing=True")
+            Sqlite = New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = CStr(Keys("DATA SOURCE")), .FailIfMissing = True}.ToString())
             Sqlite.Open()
         End Sub
 
@@ -37,7 +37,7 @@ Namespace OleDb
         Public Property SelectCommand As OleDbCommand
 
         Public Function Fill(ByVal Table As DataTable) As Integer
-            Using Adapter As New SqliteDataAdapter(SelectCommand.Sqlite())
+            Using Cmd As SqliteCommand = SelectCommand.Sqlite(), Adapter As New SqliteDataAdapter(Cmd)
                 Return Adapter.Fill(Table)
             End Using
         End Function
