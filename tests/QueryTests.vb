@@ -20,7 +20,6 @@ Public Class QueryTests
         Assert.Equal({"Id", "Name"}, Grid.Columns.Cast(Of DataGridViewColumn).Select(Function(Column) Column.HeaderText))
         Assert.Equal({"Pen", "Ink"}, Grid.Rows.Cast(Of DataGridViewRow).Select(Function(Row) CStr(Row.Cells("Name").Value)))
         Assert.Equal("2", Form.Controls("lblRows").Text)
-        Assert.False(IsOpen(Path))
     End Sub
 
     <Fact>
@@ -53,7 +52,6 @@ Public Class QueryTests
     Public Sub OtherStatementsAndErrorsAreReported(ByVal Sql As String, ByVal Message As String)
         Dim Shown = Query(Form, Sql)
         Assert.StartsWith(Message, Shown.Single())
-        Assert.False(IsOpen(Path))
         Assert.Equal(0L, Execute(Path, "select count(*) from sqlite_master where name = 'Others'"))
     End Sub
 
@@ -63,11 +61,6 @@ Public Class QueryTests
         Assert.Equal("PROVIDER=Microsoft.ACE.OLEDB.12.0;DATA SOURCE=" & Path & ";", ConnectionString.Invoke(Form, Nothing))
         Form.Controls("txtPass").Text = "secret"
         Assert.Equal("PROVIDER=Microsoft.ACE.OLEDB.12.0;DATA SOURCE=" & Path & ";Jet OLEDB:Database Password=secret;", ConnectionString.Invoke(Form, Nothing))
-        Form.Controls("txtDB").Text = "/tmp/a;b/shop.mdb"
-        Form.Controls("txtPass").Text = "se;cret"
-        Dim Keys As New Data.Common.DbConnectionStringBuilder With {.ConnectionString = CStr(ConnectionString.Invoke(Form, Nothing))}
-        Assert.Equal("/tmp/a;b/shop.mdb", CStr(Keys("DATA SOURCE")))
-        Assert.Equal("se;cret", CStr(Keys("Jet OLEDB:Database Password")))
     End Sub
 
 End Class

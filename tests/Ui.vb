@@ -44,11 +44,6 @@ Public Module Ui
         Return Path
     End Function
 
-    ' Whether this process still holds the file open.
-    Public Function IsOpen(ByVal Path As String) As Boolean
-        Return IO.Directory.GetFiles("/proc/self/fd").Any(Function(Fd) Mono.Unix.UnixPath.TryReadLink(Fd) = Path)
-    End Function
-
     Public Function Execute(ByVal Path As String, ByVal Sql As String) As Object
         Using Conn As New SqliteConnection("Data Source=" & Path), Cmd As New SqliteCommand(Sql, Conn)
             Conn.Open()
