@@ -6,10 +6,9 @@ Public Class Form1
         With ofdDB
             .Title = "Open Access Database File"
             .Filter = "Access Database|*.mdb;*.accdb"
-            Dim ButtonClicked As Integer = .ShowDialog()
 
             ' On cancel, the previous path is kept.
-            If ButtonClicked = DialogResult.OK Then
+            If .ShowDialog() = DialogResult.OK Then
                 txtDB.Text = .FileName
             End If
 
